@@ -16,7 +16,7 @@ Public Class MainForm
 
 
         ' Define the output folder path
-        Dim outputFolder As String = inputFolder & "\resized"
+        Dim outputFolder As String = Path.Combine(inputFolder, "resized")
 
         ' Get all image files in the input folder
         Dim imageFiles As String() = GetImageFiles(inputFolder)
@@ -98,7 +98,7 @@ Public Class MainForm
         Process.Start("explorer.exe", outputFolder)
     End Sub
 
-    Private Function GetImageFiles(folderPath As String) As String()
+    Friend Function GetImageFiles(folderPath As String) As String()
         Try
             ' Get the image files in the folder based on the extensions
             Dim imageExtensions As String = "*.jpg|*.jpeg|*.png|*.bmp|*.tif|*.tiff"

@@ -1,0 +1,48 @@
+Public Class Form4Tests
+
+    Private Shared Function ShowToolOn(folder As String) As Form4
+        Dim tool As New Form4()
+        tool.Show()
+        tool.ListPhotos(folder)
+        Return tool
+    End Function
+
+    <Fact>
+    Public Sub CopySelectedCopiesTheCheckedPhotosIntoSelected()
+        Dim folder As String = NewFolder()
+        SavePhoto(Path.Combine(folder, "a.jpg"), 8, 6, ImageFormat.Jpeg)
+        SavePhoto(Path.Combine(folder, "b.png"), 6, 8, ImageFormat.Png)
+        File.WriteAllText(Path.Combine(folder, "notes.txt"), "not a photo")
+        Using tool As Form4 = ShowToolOn(folder)
+            Assert.Equal({"a.jpg", "b.png"}, tool.CheckedListBox1.Items.Cast(Of String)())
+            tool.CheckedListBox1.SetItemChecked(1, True)
+
+            Assert.Equal({"1 Photos copied"}, CloseDialogs(Sub() tool.Button2.PerformClick()))
+        End Using
+        Assert.Equal({Path.Combine(folder, "selected", "b.png")}, Directory.GetFiles(Path.Combine(folder, "selected")))
+    End Sub
+
+    <Fact>
+    Public Sub CopySelectedWithNoneCheckedSaysNoPhotoSelected()
+        Dim folder As String = NewFolder()
+        SavePhoto(Path.Combine(folder, "a.jpg"), 8, 6, ImageFormat.Jpeg)
+        Using tool As Form4 = ShowToolOn(folder)
+            Assert.Equal({"No Photo selected"}, CloseDialogs(Sub() tool.Button2.PerformClick()))
+        End Using
+        Assert.False(Directory.Exists(Path.Combine(folder, "selected")))
+    End Sub
+
+    <Fact>
+    Public Sub PhotoSelectionToolHidesTheMainWindowAndBackShowsItAgain()
+        Dim main As MainForm = Global.brideRio.My.MyProject.Forms.MainForm
+        CloseDialogs(Sub() main.Show())
+        main.Button2.PerformClick()
+        Assert.False(main.Visible)
+        Assert.True(Global.brideRio.My.MyProject.Forms.Form4.Visible)
+
+        Global.brideRio.My.MyProject.Forms.Form4.Button3.PerformClick()
+        Assert.True(main.Visible)
+        main.Dispose()
+    End Sub
+
+End Class
