@@ -34,7 +34,7 @@ Partial Class Form3
         Me.TextBox1.ReadOnly = True
         Me.TextBox1.ScrollBars = System.Windows.Forms.ScrollBars.Vertical
         Me.TextBox1.Size = New System.Drawing.Size(400, 240)
-        Me.TextBox1.TabIndex = 0
+        Me.TextBox1.TabIndex = 1
         Me.TextBox1.Text = "Select Folder: choose the folder that holds your photos. Its files are listed and counted." & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & _
             "Watermark: the text drawn on each photo; leave it empty for none. Watermark Horizontal Alignment (Left, Center, Right) and Watermark Vertical Alignment (Top, Middle, Bottom) place it." & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & _
             "Photo Quality: Low, Medium or High scales the shorter side of each photo to 300, 400 or 500 px." & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & _
@@ -47,7 +47,7 @@ Partial Class Form3
         Me.Button1.Location = New System.Drawing.Point(175, 262)
         Me.Button1.Name = "Button1"
         Me.Button1.Size = New System.Drawing.Size(75, 23)
-        Me.Button1.TabIndex = 1
+        Me.Button1.TabIndex = 0
         Me.Button1.Text = "OK"
         Me.Button1.UseVisualStyleBackColor = True
         '
@@ -63,7 +63,7 @@ Partial Class Form3
         Me.MaximizeBox = False
         Me.MinimizeBox = False
         Me.Name = "Form3"
-        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "Help"
         Me.ResumeLayout(False)
         Me.PerformLayout()
