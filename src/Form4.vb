@@ -1,5 +1,3 @@
-Imports System.IO
-
 Public Class Form4
 
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click

@@ -1,9 +1,6 @@
 ' Stand-in for WMI (System.Management), which only Windows has. It holds just the members that
 ' brideRio calls and answers one query, Win32_ComputerSystemProduct, whose "UUID" is this machine's
 ' ID from /etc/machine-id written as an upper-case GUID, as WMI writes UUIDs.
-Imports System.Collections
-Imports System.Collections.Generic
-Imports System.IO
 
 Namespace System.Management
 

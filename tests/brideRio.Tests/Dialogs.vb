@@ -1,5 +1,3 @@
-Imports System.Reflection
-
 ' Helpers for the tests: no test waits on a modal window, and each works in a folder of its own.
 Friend Module Dialogs
 

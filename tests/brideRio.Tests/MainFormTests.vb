@@ -1,5 +1,3 @@
-Imports System.Reflection
-
 Public Class MainFormTests
 
     ' Shows a new main window; a first run's "Installation Complete" is closed on the way.
