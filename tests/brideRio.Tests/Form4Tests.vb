@@ -34,13 +34,15 @@ Public Class Form4Tests
 
     <Fact>
     Public Sub PhotoSelectionToolHidesTheMainWindowAndBackShowsItAgain()
-        Dim main As MainForm = Global.brideRio.My.MyProject.Forms.MainForm
+        ' The program's own default instances, through which MainForm and Form4 find each other.
+        Dim forms = Global.brideRio.My.MyProject.Forms
+        Dim main As MainForm = forms.MainForm
         CloseDialogs(Sub() main.Show())
         main.Button2.PerformClick()
         Assert.False(main.Visible)
-        Assert.True(Global.brideRio.My.MyProject.Forms.Form4.Visible)
+        Assert.True(forms.Form4.Visible)
 
-        Global.brideRio.My.MyProject.Forms.Form4.Button3.PerformClick()
+        forms.Form4.Button3.PerformClick()
         Assert.True(main.Visible)
         main.Dispose()
     End Sub
