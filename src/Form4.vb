@@ -21,9 +21,15 @@ Public Class Form4
     Private Sub CheckedListBox1_SelectedIndexChanged(sender As Object, e As EventArgs) Handles CheckedListBox1.SelectedIndexChanged
         If CheckedListBox1.SelectedItem Is Nothing Then Return
         ' The photo is copied into a new bitmap, so the file is not held open.
-        Using photo As Image = Image.FromFile(Path.Combine(Label1.Text, CStr(CheckedListBox1.SelectedItem)))
-            PictureBox1.Image = New Bitmap(photo)
-        End Using
+        Try
+            Using photo As Image = Image.FromFile(Path.Combine(Label1.Text, CStr(CheckedListBox1.SelectedItem)))
+                PictureBox1.Image = New Bitmap(photo)
+            End Using
+        Catch ex As Exception
+            ' A file that can't be read as an image shows no preview.
+            PictureBox1.Image = Nothing
+            MessageBox.Show("Error opening " & CStr(CheckedListBox1.SelectedItem) & ": " & ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        End Try
     End Sub
 
     Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click

@@ -33,7 +33,15 @@ Public Class MainForm
         For Each imageFile As String In imageFiles
             count = count + 1
             ' Get the dimensions of the original image
-            Dim originalSize As Size = GetImageDimensions(imageFile)
+            Dim originalSize As Size
+            Try
+                originalSize = GetImageDimensions(imageFile)
+            Catch ex As Exception
+                ' A file that can't be read as an image is skipped, and the rest of the batch goes on.
+                count = count - 1
+                MessageBox.Show("Error resizing " & Path.GetFileName(imageFile) & ": " & ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                Continue For
+            End Try
 
             ' Set the maximum size for the resized image
             Dim maxSize As Integer
@@ -109,10 +117,10 @@ Public Class MainForm
                 imageFiles.AddRange(files)
             Next
 
-            Return imageFiles.ToArray()
+            Return imageFiles.Distinct().ToArray()
         Catch ex As Exception
             ' Handle any exceptions
-            Console.WriteLine("Error getting image files: " & ex.Message)
+            MessageBox.Show("Error getting image files: " & ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
             ' An upper bound of -1 gives a zero-length array. The caller then processes nothing
             ' and reports 0 images.
             Return New String(-1) {} ' Return an empty array in case of error
@@ -154,6 +162,7 @@ Public Class MainForm
 
             ' The font is rebuilt with the final size so that the position calculations below
             ' measure the text as it will actually be drawn.
+            font.Dispose()
             font = New Font("Arial", font2)
 
             ' Calculate the horizontal position based on the selected option
@@ -185,6 +194,8 @@ Public Class MainForm
             If TextBox1.Text <> "" Then
                 resizedImage.DrawString(text, font, brush, horizontalPosition, verticalPosition)
             End If
+            font.Dispose()
+            brush.Dispose()
 
         End Using
 
@@ -244,6 +255,7 @@ Public Class MainForm
             Me.Cursor = Cursors.Default
 
         Catch ex As Exception
+            Me.Cursor = Cursors.Default
             MessageBox.Show("Error listing files: " & ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub

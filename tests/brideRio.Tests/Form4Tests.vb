@@ -13,8 +13,15 @@ Public Class Form4Tests
         SavePhoto(Path.Combine(folder, "a.jpg"), 8, 6, ImageFormat.Jpeg)
         SavePhoto(Path.Combine(folder, "b.png"), 6, 8, ImageFormat.Png)
         File.WriteAllText(Path.Combine(folder, "notes.txt"), "not a photo")
+        File.WriteAllText(Path.Combine(folder, "c.bmp"), "not a photo either")
         Using tool As Form4 = ShowToolOn(folder)
-            Assert.Equal({"a.jpg", "b.png"}, tool.CheckedListBox1.Items.Cast(Of String)())
+            Assert.Equal({"a.jpg", "b.png", "c.bmp"}, tool.CheckedListBox1.Items.Cast(Of String)())
+            tool.CheckedListBox1.SelectedIndex = 0
+            Assert.Equal(New Size(8, 6), tool.PictureBox1.Image.Size)
+            ' A file that isn't an image shows no preview, with an error.
+            Dim said As List(Of String) = CloseDialogs(Sub() tool.CheckedListBox1.SelectedIndex = 2)
+            Assert.StartsWith("Error opening c.bmp: ", said.Single())
+            Assert.Null(tool.PictureBox1.Image)
             tool.CheckedListBox1.SetItemChecked(1, True)
 
             Assert.Equal({"1 Photos copied"}, CloseDialogs(Sub() tool.Button2.PerformClick()))

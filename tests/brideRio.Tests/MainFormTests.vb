@@ -26,11 +26,16 @@ Public Class MainFormTests
         SavePhoto(Path.Combine(folder, "wide.jpg"), 800, 600, ImageFormat.Jpeg)
         SavePhoto(Path.Combine(folder, "tall.png"), 600, 900, ImageFormat.Png)
         File.WriteAllText(Path.Combine(folder, "notes.txt"), "not a photo")
+        ' A file that isn't an image is skipped with an error, and the batch goes on.
+        File.WriteAllText(Path.Combine(folder, "broken.jpg"), "not a photo either")
         Using main As MainForm = ShowMainForm()
             main.Label2.Text = folder
             main.TextBox1.Text = "Wedding"
 
-            Assert.Equal({"2 Images resized successfully"}, CloseDialogs(Sub() main.btnCompress.PerformClick()))
+            Dim said As List(Of String) = CloseDialogs(Sub() main.btnCompress.PerformClick())
+            Assert.StartsWith("Error resizing broken.jpg: ", said(0))
+            Assert.Equal({"2 Images resized successfully"}, said.Skip(1))
+            Assert.Equal(Cursors.Default, main.Cursor)
         End Using
 
         ' Medium scales the shorter side by CInt(400 / 600 * 100) = 67 percent.
