@@ -82,7 +82,7 @@ Public Class MainForm
             End If
 
             ' Save the resized image to the output folder
-            Dim outputFile As String = Path.Combine(outputFolder, Path.GetFileName(imageFile))
+            Dim outputFile As String = Path.Combine(outputFolder, fileName)
             ' The content is always JPEG, but the original file name and extension are kept. A
             ' file with the same name in the output folder is overwritten.
             resizedImage.Save(outputFile, System.Drawing.Imaging.ImageFormat.Jpeg)
@@ -112,7 +112,6 @@ Public Class MainForm
             Dim imageExtensions As String = "*.jpg|*.jpeg|*.png|*.bmp|*.tif|*.tiff"
             Dim imageFiles As List(Of String) = New List(Of String)()
             For Each extension As String In imageExtensions.Split("|"c)
-                Dim filePattern As String = Path.Combine(folderPath, extension)
                 Dim files As String() = Directory.GetFiles(folderPath, extension)
                 imageFiles.AddRange(files)
             Next
@@ -121,9 +120,8 @@ Public Class MainForm
         Catch ex As Exception
             ' Handle any exceptions
             MessageBox.Show("Error getting image files: " & ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
-            ' An upper bound of -1 gives a zero-length array. The caller then processes nothing
-            ' and reports 0 images.
-            Return New String(-1) {} ' Return an empty array in case of error
+            ' The caller then processes nothing and reports 0 images.
+            Return New String() {} ' Return an empty array in case of error
         End Try
     End Function
 
@@ -225,7 +223,6 @@ Public Class MainForm
             Me.Cursor = Cursors.WaitCursor
 
             Dim selectedFolderPath As String = folderDialog.SelectedPath
-            Dim outputFolder As String = selectedFolderPath & "\resized"
             ' The click handler for btnCompress reads the chosen folder back from this label.
             Label2.Text = selectedFolderPath
 
@@ -349,8 +346,7 @@ Public Class MainForm
 
             If productObject IsNot Nothing Then
                 ' Get the MachineGuid/UUID from the UUID property
-                Dim machineGuid As String = productObject("UUID").ToString()
-                Return machineGuid
+                Return productObject("UUID").ToString()
             Else
                 ' Failures are returned as text, so callers always receive a string.
                 Return "Query result is null."
