@@ -133,19 +133,19 @@ Public Class MainForm
 
         Dim text As String = TextBox1.Text
         Dim fontSize As Integer
-        Dim font2 As Integer
+        Dim finalFontSize As Integer
         Dim font As Font
         Dim brush As SolidBrush
 
 
-        Using resizedImage As Graphics = Graphics.FromImage(resizedBitmap)
+        Using graphics As Graphics = Graphics.FromImage(resizedBitmap)
             fontSize = 20
             font = New Font("Arial", fontSize)
             ' An alpha of 128 draws the watermark in half-transparent yellow.
             brush = New SolidBrush(Color.FromArgb(128, 255, 255, 0))
 
             ' Calculate the maximum font size based on image dimensions
-            Dim textSize As SizeF = resizedImage.MeasureString(text, font)
+            Dim textSize As SizeF = graphics.MeasureString(text, font)
             ' The scale factor fits the 20pt text, plus a 10 px margin, inside the new image in
             ' both directions.
             Dim scaleFactor As Single = Math.Min(newWidth / (textSize.Width + 10), newHeight / (textSize.Height + 10))
@@ -153,15 +153,15 @@ Public Class MainForm
 
             ' Set the font size condition to the maxFontSize
             If TextBox1.Text.Length > 20 Then
-                font2 = maxFontSize ' Set the font size for words above 20 characters
+                finalFontSize = maxFontSize ' Set the font size for words above 20 characters
             Else
-                font2 = fontSize ' Set the font size for words below 20 characters
+                finalFontSize = fontSize ' Set the font size for words below 20 characters
             End If
 
             ' The font is rebuilt with the final size so that the position calculations below
             ' measure the text as it will actually be drawn.
             font.Dispose()
-            font = New Font("Arial", font2)
+            font = New Font("Arial", finalFontSize)
 
             ' Calculate the horizontal position based on the selected option
             Dim horizontalPosition As Single
@@ -170,9 +170,9 @@ Public Class MainForm
             If ComboBox2.Text = "Left" Then
                 horizontalPosition = 0 ' Left side
             ElseIf ComboBox2.Text = "Center" Then
-                horizontalPosition = (newWidth - resizedImage.MeasureString(text, font).Width) / 2 ' Middle
+                horizontalPosition = (newWidth - graphics.MeasureString(text, font).Width) / 2 ' Middle
             ElseIf ComboBox2.Text = "Right" Then
-                horizontalPosition = newWidth - resizedImage.MeasureString(text, font).Width - 10 ' Right side
+                horizontalPosition = newWidth - graphics.MeasureString(text, font).Width - 10 ' Right side
             End If
 
             ' Calculate the vertical position based on the selected option
@@ -180,17 +180,17 @@ Public Class MainForm
             If ComboBox3.Text = "Top" Then
                 verticalPosition = 0 ' Top
             ElseIf ComboBox3.Text = "Middle" Then
-                verticalPosition = (newHeight - resizedImage.MeasureString(text, font).Height) / 2 ' Center
+                verticalPosition = (newHeight - graphics.MeasureString(text, font).Height) / 2 ' Center
             ElseIf ComboBox3.Text = "Bottom" Then
-                verticalPosition = newHeight - resizedImage.MeasureString(text, font).Height - 10 ' Bottom
+                verticalPosition = newHeight - graphics.MeasureString(text, font).Height - 10 ' Bottom
             End If
 
 
             ' The photo is drawn first so that the watermark lands on top of it.
-            resizedImage.InterpolationMode = InterpolationMode.HighQualityBicubic
-            resizedImage.DrawImage(originalImage, 0, 0, newWidth, newHeight)
+            graphics.InterpolationMode = InterpolationMode.HighQualityBicubic
+            graphics.DrawImage(originalImage, 0, 0, newWidth, newHeight)
             If TextBox1.Text <> "" Then
-                resizedImage.DrawString(text, font, brush, horizontalPosition, verticalPosition)
+                graphics.DrawString(text, font, brush, horizontalPosition, verticalPosition)
             End If
             font.Dispose()
             brush.Dispose()
@@ -302,7 +302,7 @@ Public Class MainForm
             Directory.CreateDirectory(programDataPath)
             ' GetMachineGuid returns error text instead of throwing, so the stored line may be a
             ' message rather than a UUID.
-            WriteListOfStringsToFile(machineGuid, filePath)
+            WriteStringToFile(machineGuid, filePath)
             ' Form5 stays visible while the message box blocks, and is hidden only after the
             ' message box is dismissed.
             Form5.Show()
@@ -313,11 +313,11 @@ Public Class MainForm
 
     End Sub
 
-    Public Sub WriteListOfStringsToFile(listOfStrings As String, filePath As String)
+    Public Sub WriteStringToFile(text As String, filePath As String)
         Try
             Using writer As StreamWriter = New StreamWriter(filePath)
 
-                writer.WriteLine(listOfStrings)
+                writer.WriteLine(text)
 
             End Using
 
